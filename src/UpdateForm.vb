@@ -1,0 +1,96 @@
+Public Class UpdateForm
+    Dim appname = Form1.appname
+    Dim rebrandsite = Form1.rebrandsite
+    Dim rebranddomain = Form1.rebranddomain
+
+
+    Private Sub UpdateForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Dim preClient As String
+        Dim postClient As String
+        If Form1.trial = True Then
+            Label2.Visible = False
+            Label3.Visible = False
+            Label4.Visible = False
+            Label1.Text = "To Upgrade to the Full Version click the button below"
+            Label1.TextAlign = ContentAlignment.MiddleCenter
+        Else
+            Button1.Visible = False
+
+            preClient = "0"
+            postClient = "0"
+
+            Dim appname As Object = My.Application.Info.DirectoryPath
+
+            Label4.Visible = False
+            Refresh()
+            If My.Computer.FileSystem.FileExists(appname + "/update/version.txt") Then
+                preClient = My.Computer.FileSystem.ReadAllText(appname + "/update/version.txt")
+                My.Computer.FileSystem.DeleteFile(appname + "/update/version.txt")
+            End If
+
+            Label2.Text = Label2.Text + preClient
+            Refresh()
+
+            Try
+                My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/version.txt", appname + "/update/version.txt") 'get the latest version
+            Catch ex As Exception
+                Text = ex.Message
+            End Try
+            If My.Computer.FileSystem.FileExists(appname + "/update/version.txt") Then
+                postClient = My.Computer.FileSystem.ReadAllText(appname + "/update/version.txt") 'get the latest version number
+            Else
+                postClient = preClient
+            End If
+
+            Label3.Text = Label3.Text + postClient
+            Label1.Text = "Checking For Channel List Updates...Complete."
+            Refresh()
+
+            If preClient <> postClient Then 'upgrade available
+
+                Label4.Left = Label1.Left + 10
+                Label4.Text = "Update Is Available...Downloading."
+                Label4.Visible = True
+
+                If My.Computer.FileSystem.FileExists(appname + "/TV.ini") Then
+                    My.Computer.FileSystem.DeleteFile(appname + "/TV.ini")
+                End If
+                If My.Computer.FileSystem.FileExists(appname + "/Rad.ini") Then
+                    My.Computer.FileSystem.DeleteFile(appname + "/Rad.ini")
+                End If
+                If My.Computer.FileSystem.FileExists(appname + "/Vid.ini") Then
+                    My.Computer.FileSystem.DeleteFile(appname + "/Vid.ini")
+                End If
+
+                Refresh()
+
+                Try
+                    Label4.Text = Label4.Text + "."
+                    Refresh()
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/TV.ini", appname + "/TV.ini") 'Download TV List
+                    Label4.Text = Label4.Text + "."
+                    Refresh()
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Rad.ini", appname + "/Rad.ini") 'Download Radio List
+                    Label4.Text = Label4.Text + "."
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Vid.ini", appname + "/Vid.ini") 'Download Video List
+                    Label4.Text = Label4.Text + "Done."
+                    Refresh()
+                Catch ex As Exception
+                    Text = ex.Message
+                End Try
+            Else
+                Label4.Visible = True 'no upgrade available
+            End If
+            Refresh()
+
+        End If
+    End Sub
+
+    Private Sub UpdateForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Process.Start(rebrandsite + "/tvpc_upd.php")
+    End Sub
+End Class

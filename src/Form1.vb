@@ -129,6 +129,8 @@ Public Class Form1
         Me.Enabled = False
         AxWindowsMediaPlayer1.URL = ""
         MsgBox("Your 15 mins trial has ended, You can re-run the program for another 15 mins or" + Chr(13) + "Activate the program by re-running the program and entering a validserial number when prompted.")
+        ' Mono's WinForms ignores Close on a disabled form.
+        Me.Enabled = True
         Me.Close()
     End Sub
 #End Region

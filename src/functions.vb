@@ -27,10 +27,10 @@ Public Module Functions
                 Next
                 cntr = cntr + 1
             Loop
-            FileClose(1)
         Catch ex As Exception
             MsgBox("Error: " & ex.Message & vbCr)
         End Try
+        FileClose(1)
 
         Form1.Text = appname + " - " + header
         thl = True

@@ -49,7 +49,7 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Public Sub AListThatCannotBeReadShowsAnError()
+    Public Sub AListThatCannotBeReadShowsAnErrorAndTheNextListStillFills()
         Dim main = Dialogs.NewForm1()
         Dim broken = IO.Path.GetTempFileName()
         IO.File.WriteAllText(broken, "[TV CHANNELS]" & vbLf & "News" & vbLf & "2" & vbLf & "World News" & vbLf)
@@ -58,6 +58,7 @@ Public Class PlayerTests
             main.ToolStripButton2.PerformClick()
             Assert.StartsWith("Error: ", Assert.Single(dialogs.Seen))
         End Using
+        IO.File.Delete(broken)
         Assert.Equal("WELREZA TV Player - Radio Channels", main.Text)
     End Sub
 

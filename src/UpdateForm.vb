@@ -35,6 +35,8 @@ Public Class UpdateForm
                 My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/version.txt", appname + "/update/version.txt") 'get the latest version
             Catch ex As Exception
                 Text = ex.Message
+                Label4.Text = ex.Message
+                My.Computer.FileSystem.WriteAllText(appname + "/update/version.txt", preClient, False)
             End Try
             If My.Computer.FileSystem.FileExists(appname + "/update/version.txt") Then
                 postClient = My.Computer.FileSystem.ReadAllText(appname + "/update/version.txt") 'get the latest version number
@@ -53,13 +55,13 @@ Public Class UpdateForm
                 Label4.Visible = True
 
                 If My.Computer.FileSystem.FileExists(appname + "/TV.ini") Then
-                    My.Computer.FileSystem.DeleteFile(appname + "/TV.ini")
+                    My.Computer.FileSystem.MoveFile(appname + "/TV.ini", appname + "/update/TV.ini", True) 'keep the old list until the new ones are in
                 End If
                 If My.Computer.FileSystem.FileExists(appname + "/Rad.ini") Then
-                    My.Computer.FileSystem.DeleteFile(appname + "/Rad.ini")
+                    My.Computer.FileSystem.MoveFile(appname + "/Rad.ini", appname + "/update/Rad.ini", True)
                 End If
                 If My.Computer.FileSystem.FileExists(appname + "/Vid.ini") Then
-                    My.Computer.FileSystem.DeleteFile(appname + "/Vid.ini")
+                    My.Computer.FileSystem.MoveFile(appname + "/Vid.ini", appname + "/update/Vid.ini", True)
                 End If
 
                 Refresh()
@@ -77,6 +79,10 @@ Public Class UpdateForm
                     Refresh()
                 Catch ex As Exception
                     Text = ex.Message
+                    For Each list In {"/TV.ini", "/Rad.ini", "/Vid.ini"} 'put the old lists and version back, so the next check tries again
+                        If My.Computer.FileSystem.FileExists(appname + "/update" + list) Then My.Computer.FileSystem.MoveFile(appname + "/update" + list, appname + list, True)
+                    Next
+                    My.Computer.FileSystem.WriteAllText(appname + "/update/version.txt", preClient, False)
                 End Try
             Else
                 Label4.Visible = True 'no upgrade available

@@ -51,6 +51,21 @@ Public Class UpdateTests
         Assert.Equal("You Already Have The Latest Version.", update.Label4.Text)
     End Sub
 
+    <Fact>
+    Public Sub AFailedListDownloadKeepsTheOldListsAndVersion()
+        Dim missing = IO.Path.Combine(site, "Rad.ini")
+        IO.File.Move(missing, missing & ".away")
+        Try
+            Check("1.0")
+        Finally
+            IO.File.Move(missing & ".away", missing)
+        End Try
+        For Each list In {"TV.ini", "Rad.ini", "Vid.ini"}
+            Assert.Equal(installed(list), IO.File.ReadAllText(IO.Path.Combine(folder, list)))
+        Next
+        Assert.Equal("1.0", IO.File.ReadAllText(IO.Path.Combine(folder, "update/version.txt")))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each file In installed
             IO.File.WriteAllText(IO.Path.Combine(folder, file.Key), file.Value)

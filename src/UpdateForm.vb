@@ -19,27 +19,27 @@ Public Class UpdateForm
             preClient = "0"
             postClient = "0"
 
-            Dim appname As Object = My.Application.Info.DirectoryPath
+            Dim apppath As String = My.Application.Info.DirectoryPath
 
             Label4.Visible = False
             Refresh()
-            If My.Computer.FileSystem.FileExists(appname + "/update/version.txt") Then
-                preClient = My.Computer.FileSystem.ReadAllText(appname + "/update/version.txt")
-                My.Computer.FileSystem.DeleteFile(appname + "/update/version.txt")
+            If My.Computer.FileSystem.FileExists(apppath + "/update/version.txt") Then
+                preClient = My.Computer.FileSystem.ReadAllText(apppath + "/update/version.txt")
+                My.Computer.FileSystem.DeleteFile(apppath + "/update/version.txt")
             End If
 
             Label2.Text = Label2.Text + preClient
             Refresh()
 
             Try
-                My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/version.txt", appname + "/update/version.txt") 'get the latest version
+                My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/version.txt", apppath + "/update/version.txt") 'get the latest version
             Catch ex As Exception
                 Text = ex.Message
                 Label4.Text = ex.Message
-                My.Computer.FileSystem.WriteAllText(appname + "/update/version.txt", preClient, False)
+                My.Computer.FileSystem.WriteAllText(apppath + "/update/version.txt", preClient, False)
             End Try
-            If My.Computer.FileSystem.FileExists(appname + "/update/version.txt") Then
-                postClient = My.Computer.FileSystem.ReadAllText(appname + "/update/version.txt") 'get the latest version number
+            If My.Computer.FileSystem.FileExists(apppath + "/update/version.txt") Then
+                postClient = My.Computer.FileSystem.ReadAllText(apppath + "/update/version.txt") 'get the latest version number
             Else
                 postClient = preClient
             End If
@@ -54,14 +54,14 @@ Public Class UpdateForm
                 Label4.Text = "Update Is Available...Downloading."
                 Label4.Visible = True
 
-                If My.Computer.FileSystem.FileExists(appname + "/TV.ini") Then
-                    My.Computer.FileSystem.MoveFile(appname + "/TV.ini", appname + "/update/TV.ini", True) 'keep the old list until the new ones are in
+                If My.Computer.FileSystem.FileExists(apppath + "/TV.ini") Then
+                    My.Computer.FileSystem.MoveFile(apppath + "/TV.ini", apppath + "/update/TV.ini", True) 'keep the old list until the new ones are in
                 End If
-                If My.Computer.FileSystem.FileExists(appname + "/Rad.ini") Then
-                    My.Computer.FileSystem.MoveFile(appname + "/Rad.ini", appname + "/update/Rad.ini", True)
+                If My.Computer.FileSystem.FileExists(apppath + "/Rad.ini") Then
+                    My.Computer.FileSystem.MoveFile(apppath + "/Rad.ini", apppath + "/update/Rad.ini", True)
                 End If
-                If My.Computer.FileSystem.FileExists(appname + "/Vid.ini") Then
-                    My.Computer.FileSystem.MoveFile(appname + "/Vid.ini", appname + "/update/Vid.ini", True)
+                If My.Computer.FileSystem.FileExists(apppath + "/Vid.ini") Then
+                    My.Computer.FileSystem.MoveFile(apppath + "/Vid.ini", apppath + "/update/Vid.ini", True)
                 End If
 
                 Refresh()
@@ -69,20 +69,20 @@ Public Class UpdateForm
                 Try
                     Label4.Text = Label4.Text + "."
                     Refresh()
-                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/TV.ini", appname + "/TV.ini") 'Download TV List
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/TV.ini", apppath + "/TV.ini") 'Download TV List
                     Label4.Text = Label4.Text + "."
                     Refresh()
-                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Rad.ini", appname + "/Rad.ini") 'Download Radio List
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Rad.ini", apppath + "/Rad.ini") 'Download Radio List
                     Label4.Text = Label4.Text + "."
-                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Vid.ini", appname + "/Vid.ini") 'Download Video List
+                    My.Computer.Network.DownloadFile("http://www." + rebranddomain + "/update/Vid.ini", apppath + "/Vid.ini") 'Download Video List
                     Label4.Text = Label4.Text + "Done."
                     Refresh()
                 Catch ex As Exception
                     Text = ex.Message
                     For Each list In {"/TV.ini", "/Rad.ini", "/Vid.ini"} 'put the old lists and version back, so the next check tries again
-                        If My.Computer.FileSystem.FileExists(appname + "/update" + list) Then My.Computer.FileSystem.MoveFile(appname + "/update" + list, appname + list, True)
+                        If My.Computer.FileSystem.FileExists(apppath + "/update" + list) Then My.Computer.FileSystem.MoveFile(apppath + "/update" + list, apppath + list, True)
                     Next
-                    My.Computer.FileSystem.WriteAllText(appname + "/update/version.txt", preClient, False)
+                    My.Computer.FileSystem.WriteAllText(apppath + "/update/version.txt", preClient, False)
                 End Try
             Else
                 Label4.Visible = True 'no upgrade available

@@ -2,30 +2,29 @@ Public Module Functions
     Dim appname = Form1.appname
     Public Function FillTree(ByVal file As String)
         Dim cnt As Integer
-        Dim thl As Boolean = False
         Dim header As String = ""
 
-        Dim a2 As String
+        Dim stream As String
 
         Form1.TreeView1.Nodes.Clear()
-        Dim cat, rad2, rad As String
-        Dim cntr As Integer
+        Dim cat, station, stationcount As String
+        Dim catindex As Integer
         Try
             FileOpen(1, file, OpenMode.Input)
-            cntr = 0
+            catindex = 0
             header = LineInput(1)
             header = header.Substring(1, header.Length - 2)
             header = StrConv(header, vbProperCase)
             Do Until EOF(1) = True
                 cat = LineInput(1) 'category name
-                rad = LineInput(1) 'number of stations
+                stationcount = LineInput(1) 'number of stations
                 Form1.TreeView1.Nodes.Add(cat) 'add category node
-                For cnt = 1 To Val(rad)
-                    rad2 = LineInput(1) 'station name
-                    a2 = LineInput(1) 'stream location
-                    Form1.TreeView1.Nodes(cntr).Nodes.Add(rad2).Tag = a2
+                For cnt = 1 To Val(stationcount)
+                    station = LineInput(1) 'station name
+                    stream = LineInput(1) 'stream location
+                    Form1.TreeView1.Nodes(catindex).Nodes.Add(station).Tag = stream
                 Next
-                cntr = cntr + 1
+                catindex = catindex + 1
             Loop
         Catch ex As Exception
             MsgBox("Error: " & ex.Message & vbCr)
@@ -33,7 +32,6 @@ Public Module Functions
         FileClose(1)
 
         Form1.Text = appname + " - " + header
-        thl = True
-        Return thl
+        Return True
     End Function
 End Module

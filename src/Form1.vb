@@ -56,9 +56,8 @@ Public Class Form1
             MsgBox("Error: " & ex.Message & Chr(13))
         End Try
         ' This sits outside the Try so the website link is set even if loading fails above.
-        Dim sitesn As String = rebrandsite
         LinkLabel1.Text = appname + "'s Website"
-        LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, sitesn)
+        LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, rebrandsite)
         ' This centres the link panel. For example, 672/2 - 144/2 = 264.
         FlowLayoutPanel1.Left = (Me.ClientSize.Width / 2) - (Me.FlowLayoutPanel1.Width / 2)
     End Sub
@@ -161,7 +160,7 @@ Public Class Form1
 #End Region
 
 #Region "LinkLabel1_LinkClicked"
-    Private Sub LinkLabel1_LinkClicked_1(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start(e.Link.LinkData)
 
     End Sub
